@@ -15,7 +15,6 @@ Class Theme
         SetStyle(ControlStyles.UserPaint Or ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer, True)
         DoubleBuffered = True
         
-        Text = "About"
         SendToBack()
         BackColor = Color.FromArgb(40, 40, 40)
         
