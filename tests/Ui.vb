@@ -25,21 +25,26 @@ Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs Action, lets Inside act on the modal window that it opens, then closes that window.
-    ''' Returns the window's message when it is a message box, else its Text; Nothing when none opened.
+    ''' Runs Action, lets Inside act on the first modal window that it opens, and closes that window and
+    ''' any other that Action opens. Returns the first window's message when it is a message box, else its
+    ''' Text; Nothing when none opened.
     ''' </summary>
     Function Modal(Action As Action, Optional Inside As Action(Of Form) = Nothing) As String
-        Dim Shown As String = Nothing
+        Dim Shown As String = Nothing, Seen = False, Before = Application.OpenForms.Cast(Of Form)().ToList()
         Dim Timer As New Timer With {.Interval = 100}
         AddHandler Timer.Tick, Sub()
-                                   Dim Window = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                   Dim Window = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Modal AndAlso f.Visible AndAlso Not Before.Contains(f))
                                    If Window Is Nothing Then Return
                                    Timer.Stop()
-                                   ' Mono's message box keeps its message in this field.
-                                   Dim Message = Window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                   Shown = If(Message Is Nothing, Window.Text, Message.GetValue(Window))
-                                   If Inside IsNot Nothing Then Inside(Window)
+                                   If Not Seen Then
+                                       Seen = True
+                                       ' Mono's message box keeps its message in this field.
+                                       Dim Message = Window.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                       Shown = If(Message Is Nothing, Window.Text, Message.GetValue(Window))
+                                       If Inside IsNot Nothing Then Inside(Window)
+                                   End If
                                    If Window.Visible Then Window.Close()
+                                   Timer.Start()
                                End Sub
         Timer.Start()
         Action()
