@@ -21,7 +21,7 @@ Public Class Frmain
     ''' saved profiles out of range, to Lv_. It adds to the list without emptying it first.
     ''' </summary>
     Sub LoadWifi_ToList()
-        Dim Info = Netsh("wlan show interfaces")
+        Dim Info = Fields(Netsh("wlan show interfaces"))
         Dim Connected = Field(Info, "State") = "connected"
         With My.Settings
             .InterfaceName = Field(Info, "Name")
@@ -124,8 +124,8 @@ Public Class Frmain
     ''' <summary>
     ''' The value of the first line of that field, or "" when there is none.
     ''' </summary>
-    Private Function Field(Output As String, Name As String) As String
-        Return Fields(Output).FirstOrDefault(Function(f) f.Key = Name).Value & ""
+    Private Function Field(Info As List(Of KeyValuePair(Of String, String)), Name As String) As String
+        Return Info.FirstOrDefault(Function(f) f.Key = Name).Value & ""
     End Function
 
     Private Function Profiles() As List(Of String)
