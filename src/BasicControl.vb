@@ -43,12 +43,13 @@ Class BasicControl
             .Clear(Color.Transparent)
             Dim T4 As New LinearGradientBrush(New Point(0, 0), New Point(Width - 1, Height - 1), C3, Color.FromArgb(60, 60, 60))
             .FillRectangle(T4, ClientRectangle)
+            T4.Dispose()
             ' Glyph is light grey while hovered and black otherwise.
             Select Case State
                 Case MouseStates.Over
-                    B1 = New SolidBrush(Color.FromArgb(222, 222, 222))
+                    B1.Dispose() : B1 = New SolidBrush(Color.FromArgb(222, 222, 222))
                 Case MouseStates.None
-                    B1 = New SolidBrush(Color.FromArgb(0, 0, 0))
+                    B1.Dispose() : B1 = New SolidBrush(Color.FromArgb(0, 0, 0))
             End Select
             .DrawRectangle(Pens.Gray, ClientRectangle)
             .DrawString(Text, Font, B1, New Point(-2, 0))

@@ -34,7 +34,7 @@ Public Class Settings
         Dim list As New List(Of String)
         Try
             Using wClient As New WebClient
-                Dim info = wClient.DownloadString("http://updates.example/Update/Mywifimanager/Update.xml")
+                Dim info = wClient.DownloadString("https://updates.example/Update/Mywifimanager/Update.xml")
                 Dim Inf As New XmlDocument
                 ' Stops the downloaded document from making the parser fetch external resources.
                 Inf.XmlResolver = Nothing

@@ -33,17 +33,19 @@ Class Theme
     
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
     MyBase.OnPaint(e)
-    MyBase.OnPaint(e)
 
     With e.Graphics
       ' Layers are painted in order and each one covers the last, so reordering these fills
       ' changes what shows.
       .Clear(Color.FromArgb(40, 40, 40))
+      ' A frame with no width or height shows nothing, and a gradient brush can't span it.
+      If Width = 0 OrElse Height = 0 Then Return
 
       Dim Area = New Rectangle(0, 0, Width, Height), Body = New LinearGradientBrush(Area, Color.FromArgb(25, 25, 25), Color.FromArgb(35, 35, 35), 90.0F), Pattern = New HatchBrush(HatchStyle.Percent10, Color.FromArgb(25, 25, 25), Color.FromArgb(35, 35, 35))
 
       ' Body Gradient
       .FillRectangle(Body, Area)
+      Body.Dispose() : Pattern.Dispose()
 
 
       ' Exterior Full Tab
@@ -61,7 +63,9 @@ Class Theme
       .FillRectangle(Draw.InnerTexture, New Rectangle(0, 0, Width - 1, 20))
 
       ' Text
-      .DrawString(Text, Font, Brushes.LightSkyBlue, New Rectangle(0, -2, Width - 21, 26), New StringFormat() With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter})
+      Using SF As New StringFormat() With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.EllipsisCharacter}
+        .DrawString(Text, Font, Brushes.LightSkyBlue, New Rectangle(0, -2, Width - 21, 26), SF)
+      End Using
     End With
   End Sub
 

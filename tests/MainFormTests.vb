@@ -44,4 +44,15 @@ Public Class MainFormTests
             Assert.Equal({True, False, True, False}, { .ViewNetwork, .ConnectClick, .ShowPassword, .Autoupdate})
         End With
     End Sub
+
+    <Fact>
+    Sub TheFramePaintsInAWindowWithNoHeight()
+        Using About As New FrAbout
+            About.Show()
+            About.ClientSize = New Size(About.ClientSize.Width, 0)
+            Using Image As New Bitmap(1, 1), Canvas = Graphics.FromImage(Image)
+                GetType(Control).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(About.Theme1, {New PaintEventArgs(Canvas, About.Theme1.ClientRectangle)})
+            End Using
+        End Using
+    End Sub
 End Class

@@ -1,14 +1,14 @@
 Imports System.Net
 
 ''' <summary>
-''' Settings.CheckUpdate against an update server that each test starts on a free port, reached as
-''' the proxy, as the program reaches its stand-in.
+''' Settings.CheckUpdate against the update server stand-in, which each test starts on a free port with
+''' an Update.xml of its own, reached as the proxy, as the program reaches it.
 ''' </summary>
 Public Class UpdateTests
     Inherits UiTest
     Implements IDisposable
 
-    Private ReadOnly Server As New HttpListener
+    Private Server As Diagnostics.Process
     Private ReadOnly Port As Integer
 
     Sub New()
@@ -20,25 +20,29 @@ Public Class UpdateTests
     End Sub
 
     Private Sub Serve(Version As String, Optional Leave As String = "")
-        Dim Nodes = {"version", "Size", "Date", "Link", "comment"}.Zip({Version, "1.2 MB", "2026-12-01", "http://updates.example/new.zip", "Faster"}, Function(n, v) If(n = Leave, "", "<" & n & ">" & v & "</" & n & ">"))
-        Dim Body = Text.Encoding.UTF8.GetBytes("<Update>" & String.Concat(Nodes) & "</Update>")
-        Server.Prefixes.Add("http://+:" & Port & "/")
-        Server.Start()
-        Server.BeginGetContext(Sub(r)
-                                   Using Response = Server.EndGetContext(r).Response
-                                       Response.OutputStream.Write(Body, 0, Body.Length)
-                                   End Using
-                               End Sub, Nothing)
+        Dim Nodes = {"version", "Size", "Date", "Link", "comment"}.Zip({Version, "1.2 MB", "2026-12-01", "https://updates.example/new.zip", "Faster"}, Function(n, v) If(n = Leave, "", "<" & n & ">" & v & "</" & n & ">"))
+        Dim Document = IO.Path.Combine(Radio, "Update.xml")
+        IO.File.WriteAllText(Document, "<Update>" & String.Concat(Nodes) & "</Update>")
+        Server = Diagnostics.Process.Start("mono", """" & IO.Path.Combine(Stubs, "update-server", "bin", "UpdateServer.exe") & """ " & Port & " """ & Document & """")
+        WaitFor(Function()
+                    Try
+                        Using New Sockets.TcpClient("127.0.0.1", Port)
+                        End Using
+                        Return True
+                    Catch
+                        Return False
+                    End Try
+                End Function)
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
-        Server.Close()
+        If Server IsNot Nothing Then Server.Kill()
     End Sub
 
     <Fact>
     Sub ANewerVersionGivesItsFiveValuesInOrder()
         Serve("9.9.9.9")
-        Assert.Equal({"9.9.9.9", "1.2 MB", "2026-12-01", "http://updates.example/new.zip", "Faster"}, My_Wifi_Manager.Settings.CheckUpdate())
+        Assert.Equal({"9.9.9.9", "1.2 MB", "2026-12-01", "https://updates.example/new.zip", "Faster"}, My_Wifi_Manager.Settings.CheckUpdate())
     End Sub
 
     <Fact>
