@@ -8,9 +8,8 @@ Imports System.Windows.Forms
 Class BasicControl
     Inherits Control
     Private State As MouseStates
-    Private C3 As Color
-    Private B1 As SolidBrush
-    Private P1, P2 As Pen
+    Private GradientStart As Color
+    Private GlyphBrush As SolidBrush
     Private Sub SetSize()
         ' This runs on every paint, so any other size set from outside snaps back to 16x16.
         If Width <> 16 Then Width = 16
@@ -29,11 +28,9 @@ Class BasicControl
         Font = New Font("Marlett", 12, FontStyle.Bold)
         ' Text is cleared here, so the glyph has to be assigned after the handle exists.
         Text = ""
-        C3 = Color.FromArgb(234, 224, 218)
+        GradientStart = Color.FromArgb(234, 224, 218)
 
-        B1 = New SolidBrush(Color.FromArgb(222, 222, 222))
-        P1 = New Pen(Color.FromArgb(12, 126, 217, 87))
-        P2 = New Pen(Color.FromArgb(12, 126, 217, 87))
+        GlyphBrush = New SolidBrush(Color.FromArgb(222, 222, 222))
         MyBase.OnHandleCreated(e)
     End Sub
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
@@ -41,18 +38,18 @@ Class BasicControl
         With e.Graphics
             .SmoothingMode = SmoothingMode.HighQuality
             .Clear(Color.Transparent)
-            Dim T4 As New LinearGradientBrush(New Point(0, 0), New Point(Width - 1, Height - 1), C3, Color.FromArgb(60, 60, 60))
-            .FillRectangle(T4, ClientRectangle)
-            T4.Dispose()
+            Dim Gradient As New LinearGradientBrush(New Point(0, 0), New Point(Width - 1, Height - 1), GradientStart, Color.FromArgb(60, 60, 60))
+            .FillRectangle(Gradient, ClientRectangle)
+            Gradient.Dispose()
             ' Glyph is light grey while hovered and black otherwise.
             Select Case State
                 Case MouseStates.Over
-                    B1.Dispose() : B1 = New SolidBrush(Color.FromArgb(222, 222, 222))
+                    GlyphBrush.Dispose() : GlyphBrush = New SolidBrush(Color.FromArgb(222, 222, 222))
                 Case MouseStates.None
-                    B1.Dispose() : B1 = New SolidBrush(Color.FromArgb(0, 0, 0))
+                    GlyphBrush.Dispose() : GlyphBrush = New SolidBrush(Color.FromArgb(0, 0, 0))
             End Select
             .DrawRectangle(Pens.Gray, ClientRectangle)
-            .DrawString(Text, Font, B1, New Point(-2, 0))
+            .DrawString(Text, Font, GlyphBrush, New Point(-2, 0))
         End With
     End Sub
     Protected Overrides Sub OnMouseLeave(ByVal e As EventArgs)
