@@ -41,11 +41,11 @@ Class Theme
       ' A frame with no width or height shows nothing, and a gradient brush can't span it.
       If Width = 0 OrElse Height = 0 Then Return
 
-      Dim Area = New Rectangle(0, 0, Width, Height), Body = New LinearGradientBrush(Area, Color.FromArgb(25, 25, 25), Color.FromArgb(35, 35, 35), 90.0F), Pattern = New HatchBrush(HatchStyle.Percent10, Color.FromArgb(25, 25, 25), Color.FromArgb(35, 35, 35))
+      Dim Area = New Rectangle(0, 0, Width, Height), Body = New LinearGradientBrush(Area, Color.FromArgb(25, 25, 25), Color.FromArgb(35, 35, 35), 90.0F)
 
       ' Body Gradient
       .FillRectangle(Body, Area)
-      Body.Dispose() : Pattern.Dispose()
+      Body.Dispose()
 
 
       ' Exterior Full Tab
