@@ -14,7 +14,6 @@ Public Class Settings
         SaveSetting("Mywifimanager", "ConnectClick", "1", frs.ConnectClick.On_Off)
         SaveSetting("Mywifimanager", "HidePassword", "1", frs.HidePassword.On_Off)
         SaveSetting("Mywifimanager", "Autoupdate", "1", frs.Autoupdate.On_Off)
-        frs = Nothing
     End Sub
 
     Sub loadSettings()
@@ -34,27 +33,25 @@ Public Class Settings
         Dim list As New List(Of String)
         Try
             Using wClient As New WebClient
-                Dim info = wClient.DownloadString("https://updates.example/Update/Mywifimanager/Update.xml")
-                Dim Inf As New XmlDocument
+                Dim Xml = wClient.DownloadString("https://updates.example/Update/Mywifimanager/Update.xml")
+                Dim Document As New XmlDocument
                 ' Stops the downloaded document from making the parser fetch external resources.
-                Inf.XmlResolver = Nothing
-                Inf.LoadXml(info)
-                Dim infos As XmlNode = Inf.SelectSingleNode("Update")
-                If infos.SelectNodes("version").Item(0).InnerText = Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString() Then
-                    list = Nothing
-                    Return list
+                Document.XmlResolver = Nothing
+                Document.LoadXml(Xml)
+                Dim UpdateNode As XmlNode = Document.SelectSingleNode("Update")
+                If UpdateNode.SelectNodes("version").Item(0).InnerText = Reflection.Assembly.GetEntryAssembly().GetName().Version.ToString() Then
+                    Return Nothing
 
                 Else
-                    list.Add(infos.SelectNodes("version").Item(0).InnerText)
-                    list.Add(infos.SelectNodes("Size").Item(0).InnerText)
-                    list.Add(infos.SelectNodes("Date").Item(0).InnerText)
-                    list.Add(infos.SelectNodes("Link").Item(0).InnerText)
-                    list.Add(infos.SelectNodes("comment").Item(0).InnerText)
+                    list.Add(UpdateNode.SelectNodes("version").Item(0).InnerText)
+                    list.Add(UpdateNode.SelectNodes("Size").Item(0).InnerText)
+                    list.Add(UpdateNode.SelectNodes("Date").Item(0).InnerText)
+                    list.Add(UpdateNode.SelectNodes("Link").Item(0).InnerText)
+                    list.Add(UpdateNode.SelectNodes("comment").Item(0).InnerText)
                 End If
             End Using
         Catch
-            list = Nothing
-            Return list
+            Return Nothing
         End Try
         Return list
     End Function
