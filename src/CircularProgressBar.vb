@@ -124,7 +124,7 @@ Class CircularProgressBar
             ' Example: Value 37 of Maximum 50 gives Level 74.
             Dim Level = CInt((mValue / mMaximum) * 100)
             ' Text grows with progress: Level 0 gives 5pt, Level 74 gives 42pt.
-            Dim FontSize = CSng(Level / 2) + CSng(5)
+            Dim FontSize = CSng(Level / 2) + 5
             Dim DrawColor As Color
             Select Case Level
                 Case 0 To 20

@@ -7,21 +7,20 @@ Public Class ProfileInfo
     ''' </summary>
     Private Sub ProfileInfo_Load(sender As Object, e As EventArgs) Handles Me.Load
         Dim MyLinesInfo = TxtInfo.Lines
-        Dim F As Integer = 0
-        Dim i As Integer = 0
+        Dim MatchIndex As Integer = 0
 
         Dim matchingItems As System.Text.RegularExpressions.MatchCollection
 
         For Each line In MyLinesInfo
             If line.Contains(Frmain.itm) Then
                 matchingItems = System.Text.RegularExpressions.Regex.Matches(TxtInfo.Text, System.Text.RegularExpressions.Regex.Escape(Frmain.itm), System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-                ' Matches are taken from the whole text, so F moves on to the next match each time
+                ' Matches are taken from the whole text, so MatchIndex moves on to the next match each time
                 ' a line contains the name.
-                TxtInfo.SelectionStart = matchingItems.Item(F).Index
+                TxtInfo.SelectionStart = matchingItems.Item(MatchIndex).Index
                 TxtInfo.SelectionLength = Frmain.itm.Length()
                 TxtInfo.SelectionColor = Color.Red
                 TxtInfo.SelectionFont = New Font("Times New Roman", 9, FontStyle.Bold)
-                F += 1
+                MatchIndex += 1
             End If
         Next
 
