@@ -1,4 +1,4 @@
-Imports System.Drawing.Drawing2D, System.Runtime.InteropServices
+Imports System.Drawing.Drawing2D
 
 ''' <summary>
 ''' Dark theme for tool strips and menus: colors come from the nested color table, and drop-down
